@@ -70,6 +70,8 @@ Public Class MainFormTests
         Main.dirSelect.SelectedItem = ".."
         Assert.Equal("\", Main.txtSelectedDir.Text)
         Browse(Folder)
+        ' The event that clearing the list raises with nothing selected changes nothing.
+        Main.dirSelect.GetType().GetMethod("OnSelectedIndexChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.dirSelect, {EventArgs.Empty})
         Assert.Equal(Folder.Replace("/", "\"), Main.txtSelectedDir.Text)
         Assert.Equal({"..", "a", "b"}, Main.dirSelect.Items.Cast(Of String))
         Main.dirSelect.SelectedItem = "a"
