@@ -41,80 +41,24 @@ Public Class MainForm
         End If
 
 
-        sw2.WriteLine("*********************************")
-        sw2.WriteLine("*********************************")
-        sw2.WriteLine("DETAILS FOR THE SUB-FOLDERS:")
-        sw2.WriteLine("*********************************")
-        sw2.WriteLine("*********************************")
-        sw2.WriteLine(" ")
-        Dim dirs() As DirectoryInfo
-        Dim di As New DirectoryInfo(txtSelectedDir.Text)
-        dirs = di.GetDirectories
-        For Each Dir In dirs
-
-            ' Only these four flags are kept, so other bits such as Directory (16) cannot upset
-            ' the subtraction checks below.
-            intTemp = Dir.Attributes And (FileAttributes.Archive Or FileAttributes.System Or FileAttributes.Hidden Or FileAttributes.ReadOnly)
-            ' The checks must go from the highest flag down (Archive 32, System 4, Hidden 2,
-            ' ReadOnly 1). Each subtraction leaves only the lower flags, so Archive plus Hidden
-            ' gives 34, then 2, and only Hidden matches after that.
-            If intTemp >= FileAttributes.Archive Then
-                intTemp = intTemp - FileAttributes.Archive
-                flsAttr = True
-            Else
-                flsAttr = False
-            End If
-
-            If intTemp >= FileAttributes.System Then
-                intTemp = intTemp - FileAttributes.System
-                flsSystem = True
-            Else
-                flsSystem = False
-            End If
-
-            If intTemp >= FileAttributes.Hidden Then
-                intTemp = intTemp - FileAttributes.Hidden
-                flsHidden = True
-            Else
-                flsHidden = False
-            End If
-
-            If intTemp >= FileAttributes.ReadOnly Then
-                intTemp = intTemp - FileAttributes.ReadOnly
-                flsReadOnly = True
-            Else
-                flsReadOnly = False
-            End If
-
-            sw2.WriteLine("Folder Name : " & Dir.Name)
-            sw2.WriteLine("Created : " & Dir.CreationTime)
-            sw2.WriteLine("Last Accessed : " & Dir.LastAccessTime)
-            sw2.WriteLine("Last Modified : " & Dir.LastWriteTime)
-            sw2.WriteLine("Archive     : " & flsAttr)
-            sw2.WriteLine("Read-only : " & flsReadOnly)
-            sw2.WriteLine("Hidden     : " & flsHidden)
-            sw2.WriteLine("System     : " & flsSystem)
+        Try
+            sw2.WriteLine("*********************************")
+            sw2.WriteLine("*********************************")
+            sw2.WriteLine("DETAILS FOR THE SUB-FOLDERS:")
+            sw2.WriteLine("*********************************")
+            sw2.WriteLine("*********************************")
             sw2.WriteLine(" ")
-            sw2.WriteLine("-------")
-            sw2.WriteLine(" ")
-        Next Dir
-        sw2.WriteLine(" ")
-        sw2.WriteLine(" ")
-        sw2.WriteLine("*********************************")
-        sw2.WriteLine("*********************************")
-        sw2.WriteLine("DETAILS FOR THE FILES:")
-        sw2.WriteLine("*********************************")
-        sw2.WriteLine("*********************************")
-        sw2.WriteLine(" ")
+            Dim dirs() As DirectoryInfo
+            Dim di As New DirectoryInfo(txtSelectedDir.Text)
+            dirs = di.GetDirectories
+            For Each Dir In dirs
 
-        Dim fi() As FileInfo
-        Dim di2 As New DirectoryInfo(txtSelectedDir.Text)
-        fi = di2.GetFiles
-        For Each fls In fi
-            ' The report is created before GetFiles runs, so it would otherwise list itself.
-            If fls.Name <> "filelist.txt" Then
-                ' The file loop uses the same descending decode as the folder loop.
-                intTemp = fls.Attributes And (FileAttributes.Archive Or FileAttributes.System Or FileAttributes.Hidden Or FileAttributes.ReadOnly)
+                ' Only these four flags are kept, so other bits such as Directory (16) cannot upset
+                ' the subtraction checks below.
+                intTemp = Dir.Attributes And (FileAttributes.Archive Or FileAttributes.System Or FileAttributes.Hidden Or FileAttributes.ReadOnly)
+                ' The checks must go from the highest flag down (Archive 32, System 4, Hidden 2,
+                ' ReadOnly 1). Each subtraction leaves only the lower flags, so Archive plus Hidden
+                ' gives 34, then 2, and only Hidden matches after that.
                 If intTemp >= FileAttributes.Archive Then
                     intTemp = intTemp - FileAttributes.Archive
                     flsAttr = True
@@ -143,11 +87,10 @@ Public Class MainForm
                     flsReadOnly = False
                 End If
 
-                sw2.WriteLine("File Name : " & fls.Name)
-                sw2.WriteLine("File Size :" & fls.Length & "byte(s)")
-                sw2.WriteLine("Created : " & fls.CreationTime)
-                sw2.WriteLine("Last Accessed : " & fls.LastAccessTime)
-                sw2.WriteLine("Last Modified : " & fls.LastWriteTime)
+                sw2.WriteLine("Folder Name : " & Dir.Name)
+                sw2.WriteLine("Created : " & Dir.CreationTime)
+                sw2.WriteLine("Last Accessed : " & Dir.LastAccessTime)
+                sw2.WriteLine("Last Modified : " & Dir.LastWriteTime)
                 sw2.WriteLine("Archive     : " & flsAttr)
                 sw2.WriteLine("Read-only : " & flsReadOnly)
                 sw2.WriteLine("Hidden     : " & flsHidden)
@@ -155,16 +98,76 @@ Public Class MainForm
                 sw2.WriteLine(" ")
                 sw2.WriteLine("-------")
                 sw2.WriteLine(" ")
-            End If
-        Next fls
-        sw2.WriteLine("*********************************")
-        sw2.WriteLine("*********************************")
+            Next Dir
+            sw2.WriteLine(" ")
+            sw2.WriteLine(" ")
+            sw2.WriteLine("*********************************")
+            sw2.WriteLine("*********************************")
+            sw2.WriteLine("DETAILS FOR THE FILES:")
+            sw2.WriteLine("*********************************")
+            sw2.WriteLine("*********************************")
+            sw2.WriteLine(" ")
+
+            Dim fi() As FileInfo
+            Dim di2 As New DirectoryInfo(txtSelectedDir.Text)
+            fi = di2.GetFiles
+            For Each fls In fi
+                ' The report is created before GetFiles runs, so it would otherwise list itself.
+                If fls.Name <> "filelist.txt" Then
+                    ' The file loop uses the same descending decode as the folder loop.
+                    intTemp = fls.Attributes And (FileAttributes.Archive Or FileAttributes.System Or FileAttributes.Hidden Or FileAttributes.ReadOnly)
+                    If intTemp >= FileAttributes.Archive Then
+                        intTemp = intTemp - FileAttributes.Archive
+                        flsAttr = True
+                    Else
+                        flsAttr = False
+                    End If
+
+                    If intTemp >= FileAttributes.System Then
+                        intTemp = intTemp - FileAttributes.System
+                        flsSystem = True
+                    Else
+                        flsSystem = False
+                    End If
+
+                    If intTemp >= FileAttributes.Hidden Then
+                        intTemp = intTemp - FileAttributes.Hidden
+                        flsHidden = True
+                    Else
+                        flsHidden = False
+                    End If
+
+                    If intTemp >= FileAttributes.ReadOnly Then
+                        intTemp = intTemp - FileAttributes.ReadOnly
+                        flsReadOnly = True
+                    Else
+                        flsReadOnly = False
+                    End If
+
+                    sw2.WriteLine("File Name : " & fls.Name)
+                    sw2.WriteLine("File Size :" & fls.Length & "byte(s)")
+                    sw2.WriteLine("Created : " & fls.CreationTime)
+                    sw2.WriteLine("Last Accessed : " & fls.LastAccessTime)
+                    sw2.WriteLine("Last Modified : " & fls.LastWriteTime)
+                    sw2.WriteLine("Archive     : " & flsAttr)
+                    sw2.WriteLine("Read-only : " & flsReadOnly)
+                    sw2.WriteLine("Hidden     : " & flsHidden)
+                    sw2.WriteLine("System     : " & flsSystem)
+                    sw2.WriteLine(" ")
+                    sw2.WriteLine("-------")
+                    sw2.WriteLine(" ")
+                End If
+            Next fls
+            sw2.WriteLine("*********************************")
+            sw2.WriteLine("*********************************")
 
 
-        ' The writer is closed before the dialog opens, so all buffered lines reach the file
-        ' first.
-        lblStatus.Text = LabelStatus & "Ready"
-        sw2.Close()
+            ' The writer is closed before the dialog opens, so all buffered lines reach the file
+            ' first. Finally also closes it when a read fails, so the file is not left open.
+            lblStatus.Text = LabelStatus & "Ready"
+        Finally
+            sw2.Close()
+        End Try
         frm = New frmList
         frm.ShowDialog()
 
