@@ -8,6 +8,7 @@ Public Class frmAbout
         ' Blocks here until the website form is closed.
         Dim x As New frmWebSite
         x.ShowDialog()
+        x.Dispose()
     End Sub
 
 End Class
