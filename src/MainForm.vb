@@ -213,7 +213,7 @@ Public Class MainForm
 
 
     Private Sub dirSelect_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dirSelect.SelectedIndexChanged
-        ' Clearing the list raises this handler again with nothing selected, which is skipped.
+        ' Clearing the list can raise this handler again with nothing selected, which is skipped.
         If dirSelect.SelectedIndex = -1 Then Exit Sub
         ' LastPath is taken from the path before the selected name is appended. For example,
         ' "\Windows\Fonts" becomes "\Windows\" and then "\Windows", while "\Windows" becomes "\".
