@@ -14,7 +14,7 @@ Public Class MainForm
     End Sub
 
 
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEnlist.Click
+    Private Sub mnuEnlist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEnlist.Click
         Const LabelStatus = "Status: "
 
         lblStatus.Text = LabelStatus & "Wait"
@@ -173,7 +173,7 @@ Public Class MainForm
 
     End Sub
 
-    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
+    Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
         Me.Dispose()
 
     End Sub
