@@ -22,7 +22,7 @@ Public Class MainForm
 
         Dim fls As FileInfo
         Dim Dir As DirectoryInfo
-        Dim flsAttr As Boolean
+        Dim flsArchive As Boolean
         Dim flsHidden As Boolean
         Dim flsReadOnly As Boolean
         Dim flsSystem As Boolean
@@ -61,9 +61,9 @@ Public Class MainForm
                 ' gives 34, then 2, and only Hidden matches after that.
                 If intTemp >= FileAttributes.Archive Then
                     intTemp = intTemp - FileAttributes.Archive
-                    flsAttr = True
+                    flsArchive = True
                 Else
-                    flsAttr = False
+                    flsArchive = False
                 End If
 
                 If intTemp >= FileAttributes.System Then
@@ -91,7 +91,7 @@ Public Class MainForm
                 sw2.WriteLine("Created : " & Dir.CreationTime)
                 sw2.WriteLine("Last Accessed : " & Dir.LastAccessTime)
                 sw2.WriteLine("Last Modified : " & Dir.LastWriteTime)
-                sw2.WriteLine("Archive     : " & flsAttr)
+                sw2.WriteLine("Archive     : " & flsArchive)
                 sw2.WriteLine("Read-only : " & flsReadOnly)
                 sw2.WriteLine("Hidden     : " & flsHidden)
                 sw2.WriteLine("System     : " & flsSystem)
@@ -118,9 +118,9 @@ Public Class MainForm
                     intTemp = fls.Attributes And (FileAttributes.Archive Or FileAttributes.System Or FileAttributes.Hidden Or FileAttributes.ReadOnly)
                     If intTemp >= FileAttributes.Archive Then
                         intTemp = intTemp - FileAttributes.Archive
-                        flsAttr = True
+                        flsArchive = True
                     Else
-                        flsAttr = False
+                        flsArchive = False
                     End If
 
                     If intTemp >= FileAttributes.System Then
@@ -149,7 +149,7 @@ Public Class MainForm
                     sw2.WriteLine("Created : " & fls.CreationTime)
                     sw2.WriteLine("Last Accessed : " & fls.LastAccessTime)
                     sw2.WriteLine("Last Modified : " & fls.LastWriteTime)
-                    sw2.WriteLine("Archive     : " & flsAttr)
+                    sw2.WriteLine("Archive     : " & flsArchive)
                     sw2.WriteLine("Read-only : " & flsReadOnly)
                     sw2.WriteLine("Hidden     : " & flsHidden)
                     sw2.WriteLine("System     : " & flsSystem)
