@@ -37,7 +37,7 @@ Public Class MainForm
         If txtSelectedDir.Text <> "\" Then
             sw2 = New StreamWriter(txtSelectedDir.Text & "\" & "filelist.txt", False)
         Else
-            sw2 = New StreamWriter(txtSelectedDir.Text & "" & "filelist.txt", False)
+            sw2 = New StreamWriter(txtSelectedDir.Text & "filelist.txt", False)
         End If
 
 
@@ -109,8 +109,7 @@ Public Class MainForm
             sw2.WriteLine(" ")
 
             Dim fi() As FileInfo
-            Dim di2 As New DirectoryInfo(txtSelectedDir.Text)
-            fi = di2.GetFiles
+            fi = di.GetFiles
             For Each fls In fi
                 ' The report is created before GetFiles runs, so it would otherwise list itself.
                 If fls.Name <> "filelist.txt" Then
@@ -188,9 +187,7 @@ Public Class MainForm
 
     Sub RefDir()
 
-        Dim Dir As DirectoryInfo
         Dim subDir As DirectoryInfo
-        Dir = New DirectoryInfo(txtSelectedDir.Text)
         Dim subDirs() As DirectoryInfo
         subDirs = New DirectoryInfo(txtSelectedDir.Text).GetDirectories
 
