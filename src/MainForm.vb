@@ -10,7 +10,7 @@ Public Class MainForm
 
 
     Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
-        MsgBox("Use this application to create the list of all the files within a folder/directory, and find the list in a text file at the scanned location.", 0, "Help")
+        MsgBox("Use this application to create the list of all the files within a folder/directory, and find the list in a text file at the scanned location.", MsgBoxStyle.OkOnly, "Help")
     End Sub
 
 
