@@ -6,9 +6,9 @@ Public Class frmAbout
 
     Private Sub lblWebAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblWebAdd.Click
         ' Blocks here until the website form is closed.
-        Dim x As New frmWebSite
-        x.ShowDialog()
-        x.Dispose()
+        Dim frm As New frmWebSite
+        frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
 End Class
